@@ -224,7 +224,6 @@ Public Class Form1
                                 ' ends the attempt with no preview.
                                 lst1.SelectedItem = lst1.Items.Item(0)
                                 iDevice = lst1.SelectedIndex
-                                OpenPreviewWindow()
                             End If
                             OpenPreviewWindow()
 
@@ -295,7 +294,7 @@ Public Class Form1
 
                         Form4.DataGridView1.DataSource = (Device.GetWorkingDevices())
                         ' An empty or malformed TextBox1 makes New Guid throw, which the Catch
-                        ' swallows without touching the driver.
+                        ' answers with Form6 without touching the driver.
                         Dim classGuid As Guid = New Guid(Form4.TextBox1.Text)
                         Dim deviceName As String = Form4.TextBox2.Text
 
@@ -305,7 +304,7 @@ Public Class Form1
 
 
                     Catch ex As Exception
-
+                        Form6.Show()
                     End Try
                 Else
                     Try
@@ -313,8 +312,6 @@ Public Class Form1
                         ' Background playback lets the driver call go ahead without waiting for
                         ' the alarm.
                         My.Computer.Audio.Play(My.Resources.alarm, AudioPlayMode.Background)
-                        ToolStripStatusLabel2.Text = "Unsecure"
-                        ToolStripStatusLabel2.ForeColor = Color.Red
 
 
                         Form4.DataGridView1.DataSource = (Device.GetWorkingDevices())
@@ -322,10 +319,12 @@ Public Class Form1
                         Dim deviceName As String = Form4.TextBox2.Text
 
                         DeviceHelper.SetDeviceEnabled(classGuid, deviceName, True)
+                        ToolStripStatusLabel2.Text = "Unsecure"
+                        ToolStripStatusLabel2.ForeColor = Color.Red
 
 
                     Catch ex As Exception
-
+                        Form6.Show()
                     End Try
 
                 End If
@@ -367,7 +366,7 @@ Public Class Form1
                         Dim deviceName As String = Form4.TextBox2.Text
 
                         ' This handler is wired to the item labelled "Enable" and passes False.
-                        ' Any failure shows Form6, unlike the other handler, which fails silently.
+                        ' Any failure shows Form6, as in the other handler.
                         DeviceHelper.SetDeviceEnabled(classGuid, deviceName, False)
 
                     Catch ex As Exception
@@ -375,8 +374,6 @@ Public Class Form1
                     End Try
                 Else
                     Try
-                        ToolStripStatusLabel2.Text = "Secure"
-                        ToolStripStatusLabel2.ForeColor = Color.DarkGreen
 
 
                         Form4.DataGridView1.DataSource = (Device.GetWorkingDevices())
@@ -384,6 +381,8 @@ Public Class Form1
                         Dim deviceName As String = Form4.TextBox2.Text
 
                         DeviceHelper.SetDeviceEnabled(classGuid, deviceName, False)
+                        ToolStripStatusLabel2.Text = "Secure"
+                        ToolStripStatusLabel2.ForeColor = Color.DarkGreen
 
                     Catch ex As Exception
                         Form6.Show()
