@@ -12,19 +12,19 @@ Public Class Form1
         Dim bRc As Boolean
         Dim sDeviceName As String = Space$(100)
         Dim sDeviceVersion As String = Space$(100)
-        Dim bCount As Integer
+        Dim iDriverIndex As Integer
 
-        bCount = 0
+        iDriverIndex = 0
         Do
             ' Driver indexes are tried from 0 upward, and the loop stops at the first index the
             ' call rejects. List position therefore equals driver index, which Check Webcam relies
             ' on when it sets iDevice from SelectedIndex.
-            bRc = capGetDriverDescriptionA(bCount, sDeviceName, 100, sDeviceVersion, 100)
+            bRc = capGetDriverDescriptionA(iDriverIndex, sDeviceName, 100, sDeviceVersion, 100)
             If bRc Then
                 ' Trim drops the trailing spaces left over from the Space$(100) buffer.
                 lst1.Items.Add(sDeviceName.Trim())
             End If
-            bCount = bCount + 1
+            iDriverIndex = iDriverIndex + 1
             ' Lets the form repaint between driver queries.
             Application.DoEvents()
         Loop Until bRc <> True
