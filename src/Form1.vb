@@ -33,10 +33,6 @@ Public Class Form1
 
     Private Sub OpenPreviewWindow()
         On Error Resume Next
-        Dim lHeight As Integer
-        Dim lwidth As Integer
-        lHeight = pView.Height
-        lwidth = pView.Width
 
         ' Open Preview window in picturebox
         hHwnd = capCreateCaptureWindowA(iDevice, WS_VISIBLE Or WS_CHILD, 0, 0, 640, 480, pView.Handle.ToInt32, 0)
