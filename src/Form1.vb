@@ -238,7 +238,7 @@ Public Class Form1
                     ' Ctrl+Esc opens Start. The one-second pause gives the search box time to take
                     ' focus before "Camera" is typed into whichever window has it.
                     SendKeys.Send("^{ESC}")
-                    Threading.Thread.Sleep("1000")
+                    Threading.Thread.Sleep(1000)
                     SendKeys.Send("Camera")
                     ss.Close()
                 End If
